@@ -237,6 +237,7 @@ Partial Class Form1
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(249, 21)
         Me.ComboBox2.TabIndex = 14
+        Me.ComboBox2.Text = "Google Search"
         '
         'TextBox21
         '
@@ -265,6 +266,7 @@ Partial Class Form1
         Me.searchprovider.Name = "searchprovider"
         Me.searchprovider.Size = New System.Drawing.Size(100, 20)
         Me.searchprovider.TabIndex = 37
+        Me.searchprovider.Text = "Google"
         Me.searchprovider.Visible = False
         '
         'Panel1

@@ -149,7 +149,7 @@ Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventAr
 
                 Else
                     Browser.Navigate("C:\Program Files\Fast Web X2\Page 1\Index.html", False)
-                    TextBox3.Text = ""
+                    TextBox22.Text = ""
                     LoginForm1.Show()
                     Timer3.Enabled = True
                 End If
@@ -164,9 +164,8 @@ Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventAr
             Browser.Navigate("C:\Program Files\Fast Web X2\Page 4\Index.html", False)
 
         End If
-        ' VB converts the text to a number for this comparison, so TextBox21 must hold a tab
-        ' index.
-        If (TextBox21.Text = TabControl1.SelectedIndex) Then
+        ' TextBox21 holds the private tab's index as text, or nothing.
+        If (TextBox21.Text = CStr(TabControl1.SelectedIndex)) Then
 
             PictureBox2.Visible = True
             Label4.Visible = True
