@@ -6,6 +6,8 @@ Public Class Form1
     Dim Loc As Point
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Application.Exit closes the window again: that close goes through as it is.
+        If (e.CloseReason = CloseReason.ApplicationExitCall) Then Exit Sub
         If (TabControl1.TabCount = 1) Then
             Application.Exit()
         ElseIf (TabControl1.TabCount >= 1) Then
@@ -19,6 +21,7 @@ Public Class Form1
                     Application.Exit()
                 End If
                 TabControl1.Controls.Remove(TabControl1.SelectedTab)
+                e.Cancel = True
             Else
                 Application.Exit()
             End If
@@ -66,6 +69,7 @@ Private Sub ComboBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.W
         ' Key code 13 is Enter.
         If (e.KeyValue = 13) Then
             Browser.Navigate(ComboBox1.Text, False)
+            If Not ComboBox1.Items.Contains(ComboBox1.Text) Then ComboBox1.Items.Add(ComboBox1.Text)
             Timer1.Enabled = True
         End If
     End Sub
@@ -82,6 +86,13 @@ Private Sub ComboBox1_MouseDoubleClick(ByVal sender As Object, ByVal e As System
 
 Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
+   End Sub
+
+Private Sub ComboBox1_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectionChangeCommitted
+        ' Picking a recent site goes there at once: the tick rewrites the address bar's text.
+        Dim Browser As CustomBrowser = DirectCast(TabControl1.SelectedTab.Tag, CustomBrowser)
+        Browser.Navigate(ComboBox1.SelectedItem, False)
+        Timer1.Enabled = True
    End Sub
 
 Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -267,7 +278,13 @@ Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.Even
 
 Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddTab("C:\Program Files\Fast Web X2\Page 3\Index.html", TabControl1)
-        
+        ' The favourites that Button12 and Button13 write, one address per line.
+        r = New System.IO.StreamReader("c:\Program Files\Fast Web X2\Favourites.fw")
+        Do While r.Peek() >= 0
+            ListBox1.Items.Add(r.ReadLine())
+        Loop
+        r.Close()
+        Timer1.Enabled = True
 end sub
 
 Private Sub ComboBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox2.Click
