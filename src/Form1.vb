@@ -74,9 +74,10 @@ Private Sub ComboBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.W
         End If
     End Sub
 
-Private Sub ComboBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBox1.MouseClick
+Private Sub ComboBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ComboBox1.MouseClick, ComboBox1.MouseDown
         ' Stops the tick from copying the browser's Url back into the address bar while the user
-        ' is typing. Enter or any navigation button starts it again.
+        ' is typing. Enter or any navigation button starts it again. (Under Mono a click in the
+        ' address bar raises MouseDown but no MouseClick.)
         Timer1.Enabled = False
     End Sub
 

@@ -23,7 +23,13 @@ Public Class JobTests
                 Using server As New Server
                     Dim form As Form1 = Started()
                     server.Held.Reset()
-                    Visit(form, server.Address("Longer_than_ten"))
+                    ' A click in the address bar (Mono raises MouseDown and Click) keeps the tick off what is typed.
+                    Raise(form.ComboBox1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                    Raise(form.ComboBox1, "OnClick", EventArgs.Empty)
+                    form.ComboBox1.Text = server.Address("Longer_than_ten")
+                    Dim typed As Date = Date.Now.AddMilliseconds(200)
+                    WaitFor(Function() Date.Now > typed)
+                    Raise(form.ComboBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                     WaitFor(Function() form.Label2.Visible AndAlso form.Label2.Text = "Loading - " & server.Address("Longer_than_ten"))
                     server.Held.Set()
                     WaitFor(Function() form.Text = "Longer_than_ten - Fast Web X2")
