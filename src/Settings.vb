@@ -20,10 +20,11 @@ Public Class Settings
         Form1.ComboBox2.Text = ComboBox1.SelectedItem + " Search"
     End Sub
 
-    ' TextBox3 says "Yes" once the blocker password was given (LoginForm1).
+    ' TextBox3 says "Yes" once the blocker password was given in LoginForm1, which is shown
+    ' until then (as the tick shows it, so that its restarts end the program under Mono too).
     Private Function Unlocked() As Boolean
         If (TextBox3.Text <> "Yes") Then
-            LoginForm1.ShowDialog()
+            LoginForm1.Show()
         End If
         Return TextBox3.Text = "Yes"
     End Function

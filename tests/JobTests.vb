@@ -241,12 +241,17 @@ Public Class JobTests
                     Assert.Equal({"http://phish.test/"}, File.ReadAllLines("C:\Program Files\Fast Web X2\Phishing.fw"))
 
                     settings.TextBox2.Text = "http://blocked.test/"
-                    Assert.Equal({"Please Enter Site Blocker Password", "You have got the password wrong!"}, Answering(DialogResult.OK, Sub() settings.Button2.PerformClick(), "wrong"))
+                    settings.Button2.PerformClick()
+                    My.Forms.LoginForm1.UsernameTextBox.Text = "wrong"
+                    Assert.Equal({"You have got the password wrong!"}, Answering(DialogResult.OK, Sub() My.Forms.LoginForm1.OK.PerformClick()))
+                    settings.Button2.PerformClick()
                     Assert.Empty(settings.lbBlocked.Items)
-                    Answering(DialogResult.OK, Sub() settings.Button2.PerformClick(), "secret")
+                    My.Forms.LoginForm1.UsernameTextBox.Text = "secret"
+                    My.Forms.LoginForm1.OK.PerformClick()
+                    settings.Button2.PerformClick()
                     Assert.Equal({"http://blocked.test/"}, File.ReadAllLines("C:\Program Files\Fast Web X2\Blocked.fw"))
                     settings.lbBlocked.SelectedIndex = 0
-                    Assert.Empty(Answering(DialogResult.OK, Sub() settings.Button3.PerformClick()))
+                    settings.Button3.PerformClick()
                     Assert.Empty(File.ReadAllLines("C:\Program Files\Fast Web X2\Blocked.fw"))
 
                     settings.Close()
@@ -265,7 +270,9 @@ Public Class JobTests
                     Dim form As Form1 = Started()
                     ' The password given once in Settings does not open a blocked site.
                     form.Button7.PerformClick()
-                    Answering(DialogResult.OK, Sub() My.Forms.Settings.Button3.PerformClick(), "secret")
+                    My.Forms.Settings.Button3.PerformClick()
+                    My.Forms.LoginForm1.UsernameTextBox.Text = "secret"
+                    My.Forms.LoginForm1.OK.PerformClick()
                     Assert.Equal("yes", form.TextBox22.Text)
                     Visit(form, server.Address("Blocked"))
                     Dim asked As Date = Date.Now.AddSeconds(1)

@@ -63,24 +63,15 @@ Friend Module UI
         Assert.True(condition())
     End Sub
 
-    ' Does the action, answering each dialog that it opens, the blocker's password dialog with the password
-    ' given; gives back their messages.
-    Function Answering(ByVal answer As DialogResult, ByVal action As Action, Optional ByVal password As String = Nothing) As List(Of String)
+    ' Does the action, answering each dialog that it opens; gives back their messages.
+    Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String), answered As New HashSet(Of Form)
         Using closer As New Windows.Forms.Timer With {.Interval = 50}
             AddHandler closer.Tick, Sub()
                                         For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso answered.Add(f)).ToList()
                                             Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                             seen.Add(If(message Is Nothing, dialog.Text, message.GetValue(dialog)))
-                                            Dim login As LoginForm1 = TryCast(dialog, LoginForm1)
-                                            If login IsNot Nothing AndAlso password IsNot Nothing Then
-                                                login.BeginInvoke(Sub()
-                                                                      login.UsernameTextBox.Text = password
-                                                                      login.OK.PerformClick()
-                                                                  End Sub)
-                                            Else
-                                                dialog.DialogResult = answer
-                                            End If
+                                            dialog.DialogResult = answer
                                         Next
                                     End Sub
             closer.Start()
