@@ -95,6 +95,7 @@ Public Class WebBrowser
     End Function
 
     Public Sub ShowPrintDialog()
+        document.DocumentName = DocumentTitle
         Using dialog As New PrintDialog With {.Document = document, .UseEXDialog = True}
             If dialog.ShowDialog() = DialogResult.OK Then document.Print()
         End Using
@@ -123,7 +124,6 @@ Public Class WebBrowser
     End Sub
 
     Private Sub document_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles document.BeginPrint
-        document.DocumentName = DocumentTitle
         printing = Text
     End Sub
 
