@@ -7,6 +7,14 @@ Public Class JobTests
     Const StartPage As String = "file:///C:/Program Files/Fast Web X2/Page 3/Index.html"
     Const BlockedPage As String = "file:///C:/Program Files/Fast Web X2/Page 1/Index.html"
 
+    ' The hint (Label5) shows while the mouse is over the button.
+    Private Sub ShowsHint(ByVal form As Form1, ByVal button As Button, ByVal hint As String)
+        Raise(button, "OnMouseEnter", EventArgs.Empty)
+        Assert.True(form.Label5.Visible AndAlso form.Label5.Text = hint)
+        Raise(button, "OnMouseLeave", EventArgs.Empty)
+        Assert.False(form.Label5.Visible)
+    End Sub
+
     <Fact>
     Sub Job01_StartOpensOneTabWithTheStartPage()
         Run(Sub()
@@ -53,14 +61,8 @@ Public Class JobTests
                     WaitFor(Function() form.Text = "One - Fast Web X2" AndAlso form.TabControl1.SelectedTab.Text = "One")
                     form.Button2.PerformClick()
                     WaitFor(Function() form.Text = "Two - Fast Web X2" AndAlso form.ComboBox1.Text = server.Address("Two"))
-                    Raise(form.Button1, "OnMouseEnter", EventArgs.Empty)
-                    Assert.True(form.Label5.Visible AndAlso form.Label5.Text = "Back")
-                    Raise(form.Button1, "OnMouseLeave", EventArgs.Empty)
-                    Assert.False(form.Label5.Visible)
-                    Raise(form.Button2, "OnMouseEnter", EventArgs.Empty)
-                    Assert.True(form.Label5.Visible AndAlso form.Label5.Text = "Forward")
-                    Raise(form.Button2, "OnMouseLeave", EventArgs.Empty)
-                    Assert.False(form.Label5.Visible)
+                    ShowsHint(form, form.Button1, "Back")
+                    ShowsHint(form, form.Button2, "Forward")
                 End Using
             End Sub)
     End Sub
@@ -79,14 +81,8 @@ Public Class JobTests
                     form.Button5.PerformClick()
                     WaitFor(Function() form.Text = "Slow - Fast Web X2")
                     Assert.Equal(2, server.Asked.Count)
-                    Raise(form.Button4, "OnMouseEnter", EventArgs.Empty)
-                    Assert.True(form.Label5.Visible AndAlso form.Label5.Text = "Stop Loading Webpage")
-                    Raise(form.Button4, "OnMouseLeave", EventArgs.Empty)
-                    Assert.False(form.Label5.Visible)
-                    Raise(form.Button5, "OnMouseEnter", EventArgs.Empty)
-                    Assert.True(form.Label5.Visible AndAlso form.Label5.Text = "Reload")
-                    Raise(form.Button5, "OnMouseLeave", EventArgs.Empty)
-                    Assert.False(form.Label5.Visible)
+                    ShowsHint(form, form.Button4, "Stop Loading Webpage")
+                    ShowsHint(form, form.Button5, "Reload")
                 End Using
             End Sub)
     End Sub
