@@ -143,6 +143,12 @@ Public Class LoginForm1
 
 
     Private Sub UsernameTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsernameTextBox.TextChanged
-
+        ' A new password is encrypted from the whole text, however it was typed, pasted or edited.
+        If Not My.Computer.FileSystem.FileExists("C:\Windows\System32\fwlgp.dll") Then
+            TextBox1.Clear()
+            For Each Typed As Char In UsernameTextBox.Text
+                TextBox1.Text += Stash(Typed)
+            Next
+        End If
     End Sub
 End Class

@@ -308,8 +308,12 @@ Public Class JobTests
                 Assert.Equal(login.TextBox1.Text(0), login.TextBox1.Text(1))
                 Assert.NotEqual(login.TextBox1.Text(1), login.TextBox1.Text(2))
                 Assert.NotEqual("aa!", login.TextBox1.Text)
+                Dim encrypted As String = login.TextBox1.Text
                 Assert.Equal({"You cannot press backspace! All Fields will be Reset!"}, Answering(DialogResult.OK, Sub() Raise(login.UsernameTextBox, "OnKeyDown", New KeyEventArgs(Keys.Back))))
                 Assert.Equal("", login.TextBox1.Text)
+                ' Pasted, or edited with Delete or the cursor moved back: the whole text is encrypted.
+                login.UsernameTextBox.Text = "!a"
+                Assert.Equal(encrypted(2) & encrypted(0), login.TextBox1.Text)
                 login.Close()
 
                 MakePassword("secret")
