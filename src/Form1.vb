@@ -20,7 +20,8 @@ Public Class Form1
                     TabControl1.Controls.Remove(TabControl1.SelectedTab)
                     Application.Exit()
                 End If
-                TabControl1.Controls.Remove(TabControl1.SelectedTab)
+                ' As Delete Tab does, which keeps the private mark on the private tab.
+                Button9_Click(Button9, EventArgs.Empty)
                 e.Cancel = True
             Else
                 Application.Exit()
@@ -256,6 +257,9 @@ Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.Event
             TextBox21.Clear()
             PictureBox2.Visible = False
             Label4.Visible = False
+        ElseIf TabControl1.SelectedIndex < TextBox21.Text Then
+            ' The private tab moves one place to the left.
+            TextBox21.Text = CStr(TextBox21.Text - 1)
         End If
     Catch ex As Exception
 
