@@ -32,14 +32,14 @@ Public Class LoginForm1
                     e.KeyChar = " "c
                 End If
 
-                TextBox1.Text += Stash(e.KeyChar)
+                TextBox1.Text += Encrypt(e.KeyChar)
 
             End If
         End If
 
     End Sub
 
-    Private Function Stash(ByVal InChar As Char) As Char
+    Private Function Encrypt(ByVal InChar As Char) As Char
 
         If CodeKeyArray(Asc(InChar)) = Nothing Then 'if there is no charkey
             Dim NewCharKey As Char
@@ -103,10 +103,10 @@ Public Class LoginForm1
         If My.Computer.FileSystem.FileExists("C:\Windows\System32\fwlgp.dll") Then
 
 
-            Dim HexMessage As String = My.Computer.FileSystem.ReadAllText("C:\Windows\System32\fwlgp.dll")
+            Dim EncryptedPassword As String = My.Computer.FileSystem.ReadAllText("C:\Windows\System32\fwlgp.dll")
             CodeKeyArray = My.Computer.FileSystem.ReadAllText("C:\Windows\System32\fwlgpc.dll") 'you cant store garbage in .txt files so .dll
-            For i As Integer = 0 To Len(HexMessage) - 1
-                TextBox2.Text += Chr(InStr(CodeKeyArray, HexMessage(i)) - 1) 'the codekeyarray shifts lef so -1
+            For i As Integer = 0 To Len(EncryptedPassword) - 1
+                TextBox2.Text += Chr(InStr(CodeKeyArray, EncryptedPassword(i)) - 1) 'the codekeyarray shifts lef so -1
             Next
             UsernameTextBox.Clear()
 
@@ -147,7 +147,7 @@ Public Class LoginForm1
         If Not My.Computer.FileSystem.FileExists("C:\Windows\System32\fwlgp.dll") Then
             TextBox1.Clear()
             For Each Typed As Char In UsernameTextBox.Text
-                TextBox1.Text += Stash(Typed)
+                TextBox1.Text += Encrypt(Typed)
             Next
         End If
     End Sub
