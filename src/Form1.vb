@@ -67,8 +67,7 @@ Private Sub ComboBox1_Click(ByVal sender As System.Object, ByVal e As System.Eve
 
 Private Sub ComboBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox1.KeyDown
         Dim Browser As CustomBrowser = DirectCast(TabControl1.SelectedTab.Tag, CustomBrowser)
-        ' Key code 13 is Enter.
-        If (e.KeyValue = 13) Then
+        If (e.KeyValue = Keys.Enter) Then
             Browser.Navigate(ComboBox1.Text, False)
             If Not ComboBox1.Items.Contains(ComboBox1.Text) Then ComboBox1.Items.Add(ComboBox1.Text)
             Timer1.Enabled = True
@@ -298,7 +297,7 @@ Private Sub ComboBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
 Private Sub ComboBox2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox2.KeyDown
         Dim Browser As CustomBrowser = DirectCast(TabControl1.SelectedTab.Tag, CustomBrowser)
-        If (e.KeyValue = 13) Then
+        If (e.KeyValue = Keys.Enter) Then
             ' searchprovider holds the provider name. Only these four exact names search, and any
             ' other name does nothing on Enter.
             If searchprovider.Text = "Google" Then

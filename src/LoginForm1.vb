@@ -18,7 +18,7 @@ Public Class LoginForm1
             'do nothing
         Else
 
-            If Asc(e.KeyChar) = 8 Then
+            If e.KeyChar = ControlChars.Back Then
                 Try
                     TextBox1.Text = Microsoft.VisualBasic.Left(TextBox1.Text, Len(TextBox1.Text) - 1)
                 Catch ex As Exception
