@@ -258,7 +258,7 @@ Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.Event
             Label4.Visible = False
         ElseIf TabControl1.SelectedIndex < TextBox21.Text Then
             ' The private tab moves one place to the left.
-            TextBox21.Text = CStr(TextBox21.Text - 1)
+            TextBox21.Text = TextBox21.Text - 1
         End If
     Catch ex As Exception
 
