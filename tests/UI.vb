@@ -45,6 +45,8 @@ Friend Module UI
                              My.Forms.Form1 = Nothing
                              My.Forms.Settings = Nothing
                              My.Forms.LoginForm1 = Nothing
+                             ' The quit that Application.Exit posts ends here, not the next test's first dialog.
+                             Application.DoEvents()
                              done.Set()
                          End Try
                      End Sub)
