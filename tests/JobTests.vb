@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Security
 Imports System.Security.Cryptography.X509Certificates
 
-' One test a job of the browser (../shared/jobs.md), through Form1 as the program makes it.
+' One test a job of the browser, through Form1 as the program makes it.
 Public Class JobTests
     Const StartPage As String = "file:///C:/Program Files/Fast Web X2/Page 3/Index.html"
     Const BlockedPage As String = "file:///C:/Program Files/Fast Web X2/Page 1/Index.html"
@@ -16,7 +16,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job01_StartOpensOneTabWithTheStartPage()
+    Sub StartOpensOneTabWithTheStartPage()
         Run(Sub()
                 Dim form As Form1 = Started()
                 Assert.Equal("Fast Web ...", form.TabControl1.SelectedTab.Text)
@@ -26,7 +26,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job02_AnAddressLoadsAndTheWindowFollows()
+    Sub AnAddressLoadsAndTheWindowFollows()
         Run(Sub()
                 Using server As New Server
                     Dim form As Form1 = Started()
@@ -49,7 +49,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job03_BackAndForwardWithTheirHints()
+    Sub BackAndForwardWithTheirHints()
         Run(Sub()
                 Using server As New Server
                     Dim form As Form1 = Started()
@@ -68,7 +68,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job04_StopAndReloadWithTheirHints()
+    Sub StopAndReloadWithTheirHints()
         Run(Sub()
                 Using server As New Server
                     Dim form As Form1 = Started()
@@ -88,7 +88,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job05_RecentSitesListAndOpenAddressesGoneTo()
+    Sub RecentSitesListAndOpenAddressesGoneTo()
         Run(Sub()
                 Using server As New Server
                     Dim form As Form1 = Started()
@@ -108,7 +108,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job06_HomeGoesToTheSavedHomepage()
+    Sub HomeGoesToTheSavedHomepage()
         Run(Sub()
                 Using server As New Server
                     File.WriteAllText("C:\Program Files\Fast Web X2\Homepage.fw", server.Address("Home"))
@@ -120,7 +120,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job07_TabsAreAddedAndClosedAndTheLastEndsTheProgram()
+    Sub TabsAreAddedAndClosedAndTheLastEndsTheProgram()
         Run(Sub()
                 Using server As New Server
                     Dim form As Form1 = Started()
@@ -139,7 +139,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job08_APrivateTabTurnsPrivateAndIsMarked()
+    Sub APrivateTabTurnsPrivateAndIsMarked()
         Run(Sub()
                 Dim form As Form1 = Started()
                 form.Button14.PerformClick()
@@ -151,7 +151,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job09_WebSearchGoesToTheProvidersAddress()
+    Sub WebSearchGoesToTheProvidersAddress()
         Run(Sub()
                 Dim before As IWebProxy = WebRequest.DefaultWebProxy
                 Using server As New Server
@@ -184,7 +184,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job10_FavouritesAreKeptAcrossARestart()
+    Sub FavouritesAreKeptAcrossARestart()
         Run(Sub()
                 Using server As New Server
                     Dim form As Form1 = Started()
@@ -212,7 +212,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job11_SettingsSaveTheHomepageProviderAndSiteLists()
+    Sub SettingsSaveTheHomepageProviderAndSiteLists()
         Run(Sub()
                 Using server As New Server
                     MakePassword("secret")
@@ -258,7 +258,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job12_ABlockedSiteOpensOnlyWithThePassword()
+    Sub ABlockedSiteOpensOnlyWithThePassword()
         Run(Sub()
                 Using server As New Server
                     MakePassword("secret")
@@ -295,7 +295,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job13_TheBlockerPasswordIsChosenAndChecked()
+    Sub TheBlockerPasswordIsChosenAndChecked()
         Run(Sub()
                 Dim login As LoginForm1 = My.Forms.LoginForm1
                 Assert.Equal({"Please choose a password to use for the Website Blocker! DO NOT USE BACKSPACE!!"}, Answering(DialogResult.OK, Sub() login.Show()))
@@ -327,7 +327,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job14_APhishingAddressShowsTheWarning()
+    Sub APhishingAddressShowsTheWarning()
         Run(Sub()
                 Using server As New Server
                     File.WriteAllText("C:\Program Files\Fast Web X2\Phishing.fw", server.Address("Phish"))
@@ -339,7 +339,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job15_PageToolsOpenTheBrowsersDialogs()
+    Sub PageToolsOpenTheBrowsersDialogs()
         Run(Sub()
                 Dim form As Form1 = Started()
                 Dim seen As New List(Of String)
@@ -356,7 +356,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job16_StatusShowsTheEncryption()
+    Sub StatusShowsTheEncryption()
         Run(Sub()
                 Dim before As RemoteCertificateValidationCallback = ServicePointManager.ServerCertificateValidationCallback
                 Using server As New Server(New X509Certificate2(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "localhost.pfx"), ""))
@@ -376,7 +376,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job17_RestartAsksFirst()
+    Sub RestartAsksFirst()
         Run(Sub()
                 Dim form As Form1 = Started()
                 Assert.Equal({"Are you sure you want to Restart Fast Web X2?"}, Answering(DialogResult.No, Sub() form.Button10.PerformClick()))
@@ -385,7 +385,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job18_ClosingTheWindowClosesATabOrEndsTheProgram()
+    Sub ClosingTheWindowClosesATabOrEndsTheProgram()
         Run(Sub()
                 Dim form As Form1 = Started()
                 form.Button8.PerformClick()
